@@ -4,7 +4,8 @@ using System.Linq;
 using System.Windows.Forms;
 using CSMediaProperties;
 using CSCommand;
-using CSFFmpeg;
+using CSVideoConverter;
+using CSVideoConverterExample;
 
 
 namespace CSFFmpegExample
@@ -22,15 +23,13 @@ namespace CSFFmpegExample
         /// Holds the latest instance created by Convert, Open or button1. Stop, Pause and Resume
         /// act only on that one.
         /// </summary>
-        CSFFmpeg.CSFFmpeg cSFFmpeg;
+        VideoConverter cSFFmpeg;
 
 
 
         private void cmdConvert_Click(object sender, EventArgs e)
         {
-            cSFFmpeg = new CSFFmpeg.CSFFmpeg();
-            
-            cSFFmpeg.FFmpegLibsPath = @"D:\MyCode\A\Apps\final\ReadyLib\Torsavan2\Developer\CSSystem\CSCommand\Library\WindowsFormsApp1\bin\Debug\ffmpeg\";
+            cSFFmpeg = new VideoConverter();
 
             // Values pass as raw text with no checks here. The form tells the user that empty
             // fields fall back to the format's defaults.
@@ -44,6 +43,7 @@ namespace CSFFmpegExample
             cSFFmpeg.VideoResolutionX = txtVideoResolutionX.Text;
             cSFFmpeg.VideoResolutionY = txtVideoResolutionY.Text;
 
+            cSFFmpeg.AudioCodec = txtAudioCodec.Text;
             cSFFmpeg.AudioBitrate = txtAudioBitrate.Text;
             cSFFmpeg.AudioSamplerate = txtAudioSampeRate.Text;
             cSFFmpeg.AudioChannels = txtAudioChannels.Text;
@@ -62,14 +62,14 @@ namespace CSFFmpegExample
 
             };
 
-            cSFFmpeg.OperationProgress += delegate (object o, int s)
+            cSFFmpeg.OperationProgress += delegate (object o, int s, OutputProperties props)
             {
                 // ProgressBar throws if the value falls outside 0 to 100, its default range, so
                 // reported progress must stay within it.
                 progressBar1.Value = s;
             };
 
-            cSFFmpeg.OperationDone += delegate (object o) 
+            cSFFmpeg.OperationDone += delegate (object o, bool aborted) 
             { 
                 System.Diagnostics.Debug.WriteLine("Done");
                 lblStatus.Text = "Done";
@@ -116,9 +116,7 @@ namespace CSFFmpegExample
 
             txtSource.Text = openFileDialog1.FileName;
 
-            cSFFmpeg = new CSFFmpeg.CSFFmpeg();
-
-            cSFFmpeg.FFmpegLibsPath = @"D:\MyCode\A\Apps\final\ReadyLib\Torsavan2\Developer\CSSystem\CSCommand\Library\WindowsFormsApp1\bin\Debug\ffmpeg\";
+            cSFFmpeg = new VideoConverter();
 
 
             // The format is appended to the full file name, so the original extension stays. For
@@ -183,7 +181,7 @@ namespace CSFFmpegExample
 
         private void button1_Click(object sender, EventArgs e)
         {
-            cSFFmpeg = new CSFFmpeg.CSFFmpeg();
+            cSFFmpeg = new VideoConverter();
 
             cSFFmpeg.OperationOutput += delegate (object o, string s)
             {
@@ -200,12 +198,12 @@ namespace CSFFmpegExample
             };
 
             // The handler is empty, so a capture never moves the progress bar.
-            cSFFmpeg.OperationProgress += delegate (object o, int s)
+            cSFFmpeg.OperationProgress += delegate (object o, int s, OutputProperties props)
             {
 
             };
 
-            cSFFmpeg.OperationDone += delegate (object o)
+            cSFFmpeg.OperationDone += delegate (object o, bool aborted)
             {
                 System.Diagnostics.Debug.WriteLine("Done");
                 lblStatus.Text = "Done";

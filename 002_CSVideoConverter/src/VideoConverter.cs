@@ -397,6 +397,8 @@ namespace CSVideoConverter
             // After an abort, the final 100% progress is suppressed.
             _CSCommand.OperationDone += (s) =>
             {
+                // Also releases the wait loop in Run when the tool ends before a Duration line.
+                _err = true;
                 if (!_aborted)
                     OperationProgress?.Invoke(this, 100, null);
             };
@@ -438,6 +440,7 @@ namespace CSVideoConverter
                     long.TryParse(GetRegexValue(s, RegexKey.Frame, RegexGroup.Two), out props.Frame);
                     double.TryParse(GetRegexValue(s, RegexKey.Fps, RegexGroup.Two), out props.Fps);
                     props.Speed = GetRegexValue(s, RegexKey.Speed, RegexGroup.Two);
+                    props.Bitrate = GetRegexValue(s, RegexKey.Bitrate, RegexGroup.Two);
                     // Example: time 00:01:30 of a 00:02:00 duration gives 75.
                     var res = (int)Math.Round(100 * props.Time.TotalMilliseconds / _duration.TotalMilliseconds);
                     System.Console.WriteLine($"{res}%");
@@ -469,6 +472,26 @@ namespace CSVideoConverter
                 // left, right and top and 20 px at the bottom.
                 WinApi.MoveWindow(_CSCommand.GetMainWindowHandle(), -60, -60, picView.Width + 120, picView.Height + 80, true);
             }
+        }
+        /// <summary>
+        /// Captures the screen into the display window (GetArgsWin) until Abort: gdigrab's
+        /// desktop on Windows, elsewhere x11grab of the display named in DISPLAY. A capture has no
+        /// Duration, so nothing is awaited and no progress is raised.
+        /// </summary>
+        public void Capture()
+        {
+            _aborted = false;
+            var input = Environment.OSVersion.Platform == PlatformID.Win32NT ? "-f gdigrab -i desktop" : $"-f x11grab -i {Environment.GetEnvironmentVariable("DISPLAY")}";
+            _CSCommand.Command = FFmpegLibsPath + @"/ffmpeg.exe";
+            _CSCommand.Arguments = $"-y {input}" + GetArgsWin();
+            _CSCommand.OperationProgress += (o, s) => OperationOutput?.Invoke(this, s);
+            _CSCommand.OperationDone += (s) =>
+            {
+                if (!_aborted)
+                    OperationDone?.Invoke(this, false);
+            };
+            _CSCommand.Start();
+            OperationStart?.Invoke(this);
         }
         /// <summary>
         /// Aborts the process before it ends.

@@ -59,6 +59,7 @@ namespace CSVideoConverterExample
                 _CSVideoConverter.VideoResolutionX = txtVideoResolutionX.Text;
                 _CSVideoConverter.VideoResolutionY = txtVideoResolutionY.Text;
 
+                _CSVideoConverter.AudioCodec = txtAudioCodec.Text;
                 _CSVideoConverter.AudioBitrate = txtAudioBitrate.Text;
                 _CSVideoConverter.AudioSamplerate = txtAudioSampeRate.Text;
                 _CSVideoConverter.AudioChannels = txtAudioChannels.Text;

@@ -62,6 +62,7 @@ Public Class frmMain
             _CSVideoConverter.VideoResolutionY = txtVideoResolutionY.Text
 
             'Set the Audio properties
+            _CSVideoConverter.AudioCodec = txtAudioCodec.Text
             _CSVideoConverter.AudioBitrate = txtAudioBitrate.Text
             _CSVideoConverter.AudioSamplerate = txtAudioSampeRate.Text
             _CSVideoConverter.AudioChannels = txtAudioChannels.Text
