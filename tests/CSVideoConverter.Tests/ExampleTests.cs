@@ -33,17 +33,7 @@ public class ExampleTests
     }
 
     [Fact]
-    public void Start_OpensTheMainWindow()
-    {
-        var exe = Path.Combine(Path.GetDirectoryName(typeof(frmMain).Assembly.Location), "CSVideoConverterExample.exe");
-        using (var program = Process.Start(new ProcessStartInfo("mono", $"\"{exe}\"") { UseShellExecute = false, RedirectStandardError = true }))
-        {
-            var stayed = !program.WaitForExit(5000);
-            if (stayed)
-                program.Kill();
-            Assert.True(stayed, program.StandardError.ReadToEnd());
-        }
-    }
+    public void Start_OpensTheMainWindow() => FormDriver.AssertStarts("CSVideoConverterExample.exe");
 
     [Fact]
     public void Open_FillsSourceDestinationAndTags_ThenClearsThemForAFileWithout()
@@ -73,7 +63,7 @@ public class ExampleTests
             app["txtSource"] = Media.Tagged;
             FormDriver.OnDialog(form =>
             {
-                shown = (form as frmMediaProperties)?.Controls.OfType<PropertyGrid>().Single().SelectedObject as MediaProperties;
+                shown = form.Controls.OfType<PropertyGrid>().SingleOrDefault()?.SelectedObject as MediaProperties;
                 if (shown != null)
                     form.Close();
                 return shown != null;
@@ -86,7 +76,7 @@ public class ExampleTests
 
             app["txtSource"] = Media.NotMedia;
             var message = FormDriver.NextMessage();
-            FormDriver.OnDialog(form => form is frmMediaProperties && message() != null && Close(form));
+            FormDriver.OnDialog(form => form.Name == "frmMediaProperties" && message() != null && Close(form));
             app.Click("cmdMediaProperties");
             Assert.Equal("Cannot open media file", message());
         }

@@ -56,6 +56,19 @@ public sealed class FormDriver : IDisposable
     /// <summary>The ffmpeg or ffprobe process of the converter that the form holds.</summary>
     public Process Tool(string converterField) => (Process)Field(Field(Field(Form, converterField), "_CSCommand"), "_process");
 
+    /// <summary>Starts the program as a user does; its window must still be open after 5 s.</summary>
+    public static void AssertStarts(string exe)
+    {
+        var path = Path.Combine(Path.GetDirectoryName(typeof(FormDriver).Assembly.Location), exe);
+        using (var program = Process.Start(new ProcessStartInfo("mono", $"\"{path}\"") { UseShellExecute = false, RedirectStandardError = true }))
+        {
+            var stayed = !program.WaitForExit(5000);
+            if (stayed)
+                program.Kill();
+            Xunit.Assert.True(stayed, program.StandardError.ReadToEnd());
+        }
+    }
+
     public static bool PumpUntil(Func<bool> done, double seconds = 60)
     {
         var watch = Stopwatch.StartNew();

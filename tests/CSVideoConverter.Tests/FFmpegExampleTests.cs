@@ -1,0 +1,42 @@
+using System.IO;
+using System.Windows.Forms;
+using Xunit;
+
+/// <summary>The older C# example's own jobs (001); the rules it shares are tested through 003.</summary>
+public class FFmpegExampleTests
+{
+    static FormDriver Start() => new FormDriver(new CSFFmpegExample.frmMain());
+
+    [Fact]
+    public void Start_OpensTheMainWindow() => FormDriver.AssertStarts("CSFFmpegExample.exe");
+
+    [Fact]
+    public void Convert_MovesTheProgressBarTo100_ThenShowsDone()
+    {
+        using (var app = Start())
+        {
+            var output = Media.Out("ffmpeg-example.mp4");
+            app["txtSource"] = Media.Tagged;
+            app["txtDestination"] = output;
+            app.Click("cmdConvert");
+            Assert.True(FormDriver.PumpUntil(() => app["lblStatus"] == "Done"));
+            Assert.Equal(100, app.Control<ProgressBar>("progressBar1").Value);
+            Assert.True(File.Exists(output));
+        }
+    }
+
+    [Fact]
+    public void Capture_ShowsFFmpegsLines_UntilStop()
+    {
+        using (var app = Start())
+        {
+            app.Click("button1");
+            Assert.True(FormDriver.PumpUntil(() => app["lblStatus"].StartsWith("frame=")));
+            var ffmpeg = app.Tool("cSFFmpeg");
+            app.Click("cmdStop");
+            Assert.True(FormDriver.PumpUntil(() => app["lblStatus"] == "Done"));
+            Assert.True(ffmpeg.WaitForExit(5000));
+            Assert.Equal(0, app.Control<ProgressBar>("progressBar1").Value);
+        }
+    }
+}
