@@ -453,8 +453,8 @@ namespace CSVideoConverter
             };
             _CSCommand.Start();
             OperationStart?.Invoke(this);
-            // Blocks the calling thread until the first Duration line is parsed, pumping UI
-            // messages every 100 ms so events can still be handled.
+            // Blocks the calling thread until the first Duration line is parsed or the tool has
+            // ended, pumping UI messages every 100 ms so events can still be handled.
             while (!_started && !_err)
             {
                 Application.DoEvents();
