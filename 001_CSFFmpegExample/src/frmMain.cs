@@ -20,8 +20,8 @@ namespace CSFFmpegExample
         private static CommandLine _CSCommand;
 
         /// <summary>
-        /// Holds the latest instance created by Convert, Open or button1. Stop, Pause and Resume
-        /// act only on that one.
+        /// Holds the latest instance created by Convert or button1. Stop, Pause and Resume act only
+        /// on that one; Open reads the file with an instance of its own.
         /// </summary>
         VideoConverter cSFFmpeg;
 
@@ -29,6 +29,9 @@ namespace CSFFmpegExample
 
         private void cmdConvert_Click(object sender, EventArgs e)
         {
+            // The previous run is stopped and released before its instance is replaced.
+            cSFFmpeg?.Abort();
+            cSFFmpeg?.Dispose();
             cSFFmpeg = new VideoConverter();
 
             // Values pass as raw text with no checks here. The form tells the user that empty
@@ -116,7 +119,7 @@ namespace CSFFmpegExample
 
             txtSource.Text = openFileDialog1.FileName;
 
-            cSFFmpeg = new VideoConverter();
+            var openConverter = new VideoConverter();
 
 
             // The format is appended to the full file name, so the original extension stays. For
@@ -126,7 +129,7 @@ namespace CSFFmpegExample
 
 
 
-            CSMediaProperties.MediaProperties mediaProperties = await cSFFmpeg.Open(txtSource.Text);
+            CSMediaProperties.MediaProperties mediaProperties = await openConverter.Open(txtSource.Text);
 
             if (mediaProperties.Format == null) {
 
@@ -164,6 +167,7 @@ namespace CSFFmpegExample
             frmMediaProperties.LoadMediaFile(txtSource.Text);
 
             frmMediaProperties.ShowDialog(this);
+            frmMediaProperties.Dispose();
 
         }
 
@@ -172,7 +176,9 @@ namespace CSFFmpegExample
             // The "--Video--" and "--Audio--" entries are group headers. Picking one substitutes a
             // real format before the destination path is rebuilt.
             if (cboDestinationFormat.Text == "--Video--") cboDestinationFormat.Text = "MP4";
-            if (cboDestinationFormat.Text == "--Audio--") cboDestinationFormat.Text = "Mp3";
+            if (cboDestinationFormat.Text == "--Audio--") cboDestinationFormat.Text = "MP3";
+            // With no source yet there is no folder to build the destination from.
+            if (txtSource.Text == "") return;
 
             txtDestination.Text = Path.GetDirectoryName(txtSource.Text) + "\\" + Path.GetFileName(txtSource.Text) + "." + cboDestinationFormat.Text;
         }
@@ -181,6 +187,8 @@ namespace CSFFmpegExample
 
         private void button1_Click(object sender, EventArgs e)
         {
+            cSFFmpeg?.Abort();
+            cSFFmpeg?.Dispose();
             cSFFmpeg = new VideoConverter();
 
             cSFFmpeg.OperationOutput += delegate (object o, string s)

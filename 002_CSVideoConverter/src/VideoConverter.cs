@@ -386,6 +386,9 @@ namespace CSVideoConverter
             _started = false;
             _err = false;
             _aborted = false;
+            // A fresh command object, so the handlers below are attached once for this run.
+            _CSCommand.Dispose();
+            _CSCommand = new CommandLine();
             _CSCommand.Command = FFmpegLibsPath + @"/ffmpeg.exe";
             _CSCommand.Arguments = GetArgs();
             if (picView != null)
@@ -429,13 +432,14 @@ namespace CSVideoConverter
                         _started = true;
                         OperationStart?.Invoke(this);
                     }
-                    OperationStart?.Invoke(this);
                 }
                 // props is reused across lines. A failed parse sets Time to zero, so lines without
                 // a time are not reported as progress.
                 TimeSpan.TryParse(GetRegexValue(s, RegexKey.Time, RegexGroup.Two), out props.Time);
                 if (props.Time.TotalMilliseconds > 0)
                 {
+                    // A source without a Duration line (a live stream) releases the wait loop here.
+                    _started = true;
                     long.TryParse(GetRegexValue(s, RegexKey.Size, RegexGroup.Two), out props.Size);
                     long.TryParse(GetRegexValue(s, RegexKey.Frame, RegexGroup.Two), out props.Frame);
                     double.TryParse(GetRegexValue(s, RegexKey.Fps, RegexGroup.Two), out props.Fps);
@@ -453,8 +457,8 @@ namespace CSVideoConverter
             };
             _CSCommand.Start();
             OperationStart?.Invoke(this);
-            // Blocks the calling thread until the first Duration line is parsed or the tool has
-            // ended, pumping UI messages every 100 ms so events can still be handled.
+            // Blocks the calling thread until the first Duration or progress line is parsed or the
+            // tool has ended, pumping UI messages every 100 ms so events can still be handled.
             while (!_started && !_err)
             {
                 Application.DoEvents();
@@ -482,6 +486,8 @@ namespace CSVideoConverter
         {
             _aborted = false;
             var input = Environment.OSVersion.Platform == PlatformID.Win32NT ? "-f gdigrab -i desktop" : $"-f x11grab -i {Environment.GetEnvironmentVariable("DISPLAY")}";
+            _CSCommand.Dispose();
+            _CSCommand = new CommandLine();
             _CSCommand.Command = FFmpegLibsPath + @"/ffmpeg.exe";
             _CSCommand.Arguments = $"-y {input}" + GetArgsWin();
             _CSCommand.OperationProgress += (o, s) => OperationOutput?.Invoke(this, s);
@@ -498,11 +504,11 @@ namespace CSVideoConverter
         /// </summary>
         public void Abort()
         {
-            // Abort raises OperationDone itself with aborted=true. The flag keeps the command
-            // callbacks from reporting completion.
+            // Abort raises OperationDone itself with aborted=true. The flag, set before the process
+            // ends, keeps the command callbacks from reporting completion.
+            _aborted = true;
             _CSCommand.Abort();
             OperationDone?.Invoke(this, true);
-            _aborted = true;
         }
         /// <summary>
         /// Suspends the process.

@@ -23,6 +23,7 @@ namespace CSVideoConverterExample
             frmMediaProperties frm = new frmMediaProperties();
             frm.LoadMediaFile(txtSource.Text);
             frm.ShowDialog();
+            frm.Dispose();
         }
 
         /// <summary>
@@ -41,7 +42,9 @@ namespace CSVideoConverterExample
                 var sLibsPath = "";
 
                 // A new converter is built on every click, so the handlers below are attached to
-                // this instance only.
+                // this instance only. The previous one is stopped and released first.
+                _CSVideoConverter?.Abort();
+                _CSVideoConverter?.Dispose();
                 _CSVideoConverter = new CSVideoConverter.VideoConverter("UserName", "RegKey", sLibsPath);
 
 
@@ -155,8 +158,7 @@ namespace CSVideoConverterExample
         }
 
         /// <summary>
-        /// The field is null until Convert or Open has run; the catch absorbs the resulting
-        /// exception.
+        /// The field is null until Convert has run; the catch absorbs the resulting exception.
         /// </summary>
         private void cmdStop_Click(object sender, EventArgs e)
         {
@@ -201,14 +203,13 @@ namespace CSVideoConverterExample
                     txtSource.Text = openFileDialog1.FileName;
                     var sLibsPath = "";
 
-                    // This also assigns the shared field; cmdConvert_Click creates its own
-                    // instance before converting.
-                    using (_CSVideoConverter = new CSVideoConverter.VideoConverter("UserName", "RegKey", sLibsPath))
+                    // An instance of its own, so the shared field keeps a running conversion.
+                    using (var openConverter = new CSVideoConverter.VideoConverter("UserName", "RegKey", sLibsPath))
                     {
                         // The full source file name, extension included, is kept and the format is
                         // appended; C:\v\clip.avi with MP4 gives C:\v\clip.avi.MP4.
                         txtDestination.Text = Path.GetDirectoryName(txtSource.Text) + @"\" + Path.GetFileName(txtSource.Text) + "." + cboDestinationFormat.Text;
-                        MediaProperties _MediaProperties = await _CSVideoConverter.Open(txtSource.Text);
+                        MediaProperties _MediaProperties = await openConverter.Open(txtSource.Text);
                         // When Format is null the tag boxes keep their current text.
                         if (_MediaProperties.Format != null)
                         {
@@ -257,7 +258,10 @@ namespace CSVideoConverterExample
             if (cboDestinationFormat.Text == "--Video--")
                 cboDestinationFormat.Text = "MP4";
             if (cboDestinationFormat.Text == "--Audio--")
-                cboDestinationFormat.Text = "Mp3";
+                cboDestinationFormat.Text = "MP3";
+            // With no source yet there is no folder to build the destination from.
+            if (txtSource.Text == "")
+                return;
             // Rebuilt the same way as in cmdOpenMedia_Click so the extension follows the chosen
             // format.
             txtDestination.Text = Path.GetDirectoryName(txtSource.Text) + @"\" + Path.GetFileName(txtSource.Text) + "." + cboDestinationFormat.Text;

@@ -6,8 +6,8 @@ Public Class frmMain
 
 
     ''' <summary>
-    ''' Holds whichever instance Convert or Open created last, and Stop, Pause, Resume and closing
-    ''' all act on that one.
+    ''' Holds the instance Convert created last, and Stop, Pause, Resume and closing all act on
+    ''' that one; Open reads the file with an instance of its own.
     ''' </summary>
     Dim _CSVideoConverter As VideoConverter
 
@@ -21,6 +21,7 @@ Public Class frmMain
         Dim frm = New frmMediaProperties
         frm.LoadMediaFile(txtSource.Text)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     'Check if the selected destination format is an audio one or a video one
@@ -41,7 +42,9 @@ Public Class frmMain
             'Initiate the VideoConverter component
             Dim VideoConverterKey As String = ""
             ' A new instance per click, so the handlers below are attached only to this run's
-            ' converter.
+            ' converter. The previous one is stopped and released first.
+            _CSVideoConverter?.Abort()
+            _CSVideoConverter?.Dispose()
             _CSVideoConverter = New VideoConverter("UserName", "RegKey", VideoConverterKey)
             _CSVideoConverter.FileSource = txtSource.Text
             _CSVideoConverter.FileDestination = txtDestination.Text
@@ -136,7 +139,7 @@ Public Class frmMain
 
     'Abort the operation
     Private Sub cmdStop_Click(sender As Object, e As EventArgs) Handles cmdStop.Click
-        ' Before any Convert or Open the field is Nothing, and the empty Catch turns the click
+        ' Before any Convert the field is Nothing, and the empty Catch turns the click
         ' into a no-op.
         Try
             _CSVideoConverter.Abort()
@@ -173,7 +176,7 @@ Public Class frmMain
             cboDestinationFormat.Text = "MP4"
         End If
         If cboDestinationFormat.Text = "--Audio--" Then
-            cboDestinationFormat.Text = "Mp3"
+            cboDestinationFormat.Text = "MP3"
         End If
         ' The source extension is kept and the format is appended, so C:\media\clip.avi with MP4
         ' becomes C:\media\clip.avi.MP4.
@@ -208,15 +211,14 @@ Public Class frmMain
                 txtSource.Text = openDialog.FileName
 
                 Dim VideoConverterKey As String = ""
-                _CSVideoConverter = New VideoConverter("UserName", "RegKey", VideoConverterKey)
 
-                ' The instance is disposed at End Using, but the field keeps pointing to it until
-                ' the next Convert replaces it.
-                Using _CSVideoConverter
+                ' An instance of its own, disposed at End Using, so the field keeps a running
+                ' conversion.
+                Using openConverter As New VideoConverter("UserName", "RegKey", VideoConverterKey)
                     'Set the destination file name the same of the source plus the selected format as extension
                     txtDestination.Text = Path.GetDirectoryName(txtSource.Text) + "\" + Path.GetFileName(txtSource.Text) + "." + cboDestinationFormat.Text
                     'Call the propery MediaProperties to get all the media file properties
-                    Dim MediaProps As MediaProperties = Await _CSVideoConverter.Open(txtSource.Text)
+                    Dim MediaProps As MediaProperties = Await openConverter.Open(txtSource.Text)
 
                     ' With no Format, the tag boxes keep their earlier text.
                     If MediaProps.Format IsNot Nothing Then

@@ -93,8 +93,10 @@ public class ExampleTests
     {
         using (var app = Start())
         {
-            app["txtSource"] = "/media/clip.avi";
             var formats = app.Control<ComboBox>("cboDestinationFormat");
+            formats.SelectedItem = "MKV";
+            Assert.Equal("", app["txtDestination"]);
+            app["txtSource"] = "/media/clip.avi";
             formats.SelectedItem = "AVI";
             Assert.Equal("/media\\clip.avi.AVI", app["txtDestination"]);
             formats.SelectedItem = "--Video--";

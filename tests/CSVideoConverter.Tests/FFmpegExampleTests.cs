@@ -11,6 +11,16 @@ public class FFmpegExampleTests
     public void Start_OpensTheMainWindow() => FormDriver.AssertStarts("CSFFmpegExample.exe");
 
     [Fact]
+    public void DestinationFormat_BeforeAnySource_LeavesTheDestinationEmpty()
+    {
+        using (var app = Start())
+        {
+            app.Control<ComboBox>("cboDestinationFormat").SelectedItem = "AVI";
+            Assert.Equal("", app["txtDestination"]);
+        }
+    }
+
+    [Fact]
     public void Convert_MovesTheProgressBarTo100_ThenShowsDone()
     {
         using (var app = Start())

@@ -122,6 +122,19 @@ Public Class ExampleVBTests
     End Sub
 
     <Fact>
+    Public Sub Stop_AfterOpeningAFile_StillEndsTheRunningConversion()
+        Using app = Start()
+            Dim ffmpeg = StartLongConversion(app)
+            FormDriver.ChooseFile(Clip("tagged.mp4", 3))
+            app.Click("cmdOpenMedia")
+            Assert.True(FormDriver.PumpUntil(Function() app("txtID3Title") = "T1"))
+            app.Click("cmdStop")
+            Assert.True(ffmpeg.WaitForExit(5000))
+            Assert.Contains("Done (Aborted).", app.Statuses)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PauseThenResume_HaltsFFmpeg_ThenFinishes()
         Using app = Start()
             Dim ffmpeg = StartLongConversion(app)
