@@ -79,7 +79,15 @@ namespace CSFFmpegExample
 
             };
 
-            cSFFmpeg.Run();
+            // A missing source or destination is shown as a message instead of ending the program.
+            try
+            {
+                cSFFmpeg.Run();
+            }
+            catch (Exception ex)
+            {
+                MessageBox.Show(ex.Message);
+            }
 
         }
 

@@ -36,6 +36,20 @@ public class FFmpegExampleTests
     }
 
     [Fact]
+    public void Convert_OfAMissingSource_ShowsAMessage_AndLeavesPauseANoOp()
+    {
+        using (var app = Start())
+        {
+            var message = FormDriver.NextMessage();
+            app["txtSource"] = Path.Combine(Media.Dir, "missing.mp4");
+            app["txtDestination"] = Media.Out("missing-out.mp4");
+            app.Click("cmdConvert");
+            Assert.Equal("Source file is not existed.\nParameter name: FileSource", message());
+            app.Click("cmdPause");
+        }
+    }
+
+    [Fact]
     public void Capture_ShowsFFmpegsLines_UntilStop()
     {
         using (var app = Start())
