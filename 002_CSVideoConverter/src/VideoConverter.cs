@@ -152,7 +152,7 @@ namespace CSVideoConverter
         /// The quotes are part of the value because it is passed as one output name that contains
         /// spaces.
         /// </summary>
-        public string DispWinSDLName { get; set; } = '\"'.ToString() + "CSWebCam Display Window" + '\"'.ToString();
+        public string DispWinSDLName { get; set; } = "\"CSWebCam Display Window\"";
         public VideoConverter(string UserName = "", string UserKey = "", string LibsPath = "")
         {
             this.UserName = UserName;
@@ -164,8 +164,7 @@ namespace CSVideoConverter
                 {
                     // Selects the bitness folder that matches the process. Example: a 64-bit
                     // process uses <exe folder>\CSPlugins\FFmpeg\x64.
-                    var temp = Path.Combine(entryLocation, Path.Combine(Path.Combine("CSPlugins", "FFmpeg"), (IntPtr.Size == 8 ? "x64" : "x86")));
-                    FFmpegLibsPath = temp;
+                    FFmpegLibsPath = Path.Combine(entryLocation, "CSPlugins", "FFmpeg", IntPtr.Size == 8 ? "x64" : "x86");
                 }
             }
             else
@@ -271,7 +270,7 @@ namespace CSVideoConverter
             // destination checks.
             if (ArgsDirect != "")
                 return ArgsDirect;
-            var args = $"-y";
+            var args = "-y";
             // -ss and -t come before -i, so FFmpeg applies them to the input. Zero or negative
             // values are omitted. TimeSpan.ToString gives hh:mm:ss, for example 90 seconds as
             // 00:01:30.
@@ -355,8 +354,7 @@ namespace CSVideoConverter
             var serializer = new XmlSerializer(typeof(MediaProperties));
             using (TextReader reader = new StringReader(ret))
             {
-                var MediaProperties = (MediaProperties)serializer.Deserialize(reader);
-                return MediaProperties;
+                return (MediaProperties)serializer.Deserialize(reader);
             }
         }
         /// <summary>
@@ -366,12 +364,11 @@ namespace CSVideoConverter
         private string GetRegexValue(string line, RegexKey regexKey, RegexGroup regexGroup)
         {
             var TempValue = "";
-            var ReplaceSearch = "";
             var regexPattern = new RegexPattern();
             var regexSearchPattern = regexPattern.GetValue(regexKey);
             if (line != null)
             {
-                ReplaceSearch = System.Text.RegularExpressions.Regex.Replace(line, regexSearchPattern.OriginalKey, regexSearchPattern.ReplaceKey);
+                var ReplaceSearch = System.Text.RegularExpressions.Regex.Replace(line, regexSearchPattern.OriginalKey, regexSearchPattern.ReplaceKey);
                 var match = System.Text.RegularExpressions.Regex.Match(ReplaceSearch, regexSearchPattern.RegexSearchKey);
                 TempValue = match.Groups[(int)regexGroup].Value;
             }
