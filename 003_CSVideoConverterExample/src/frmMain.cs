@@ -110,7 +110,7 @@ namespace CSVideoConverterExample
 
                         try
                         {
-                            lblStatus.Text = "Frame:" + ConvertingProperties.Frame.ToString() + " Size:" + ConvertingProperties.Size.ToString() + " FPS:" + ConvertingProperties.Fps.ToString() + " Time:" + ConvertingProperties.Time.ToString() + " Bitrate:" + ConvertingProperties.Bitrate + " Speed:" + ConvertingProperties.Speed; ;
+                            lblStatus.Text = "Frame:" + ConvertingProperties.Frame.ToString() + " Size:" + ConvertingProperties.Size.ToString() + " FPS:" + ConvertingProperties.Fps.ToString() + " Time:" + ConvertingProperties.Time.ToString() + " Bitrate:" + ConvertingProperties.Bitrate + " Speed:" + ConvertingProperties.Speed;
                             // ProgressBar.Value must stay within Minimum..Maximum, 0..100 by
                             // default, or the setter throws; the surrounding catch discards that
                             // exception.
@@ -121,7 +121,7 @@ namespace CSVideoConverterExample
                         }
                         catch { }
 
-                    })); ;
+                    }));
 
                 };
 

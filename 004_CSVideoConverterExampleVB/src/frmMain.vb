@@ -40,12 +40,12 @@ Public Class frmMain
     Private Sub cmdConvert_Click(sender As Object, e As EventArgs) Handles cmdConvert.Click
         Try
             'Initiate the VideoConverter component
-            Dim VideoConverterKey As String = ""
+            Dim sLibsPath As String = ""
             ' A new instance per click, so the handlers below are attached only to this run's
             ' converter. The previous one is stopped and released first.
             _CSVideoConverter?.Abort()
             _CSVideoConverter?.Dispose()
-            _CSVideoConverter = New VideoConverter("UserName", "RegKey", VideoConverterKey)
+            _CSVideoConverter = New VideoConverter("UserName", "RegKey", sLibsPath)
             _CSVideoConverter.FileSource = txtSource.Text
             _CSVideoConverter.FileDestination = txtDestination.Text
 
@@ -210,11 +210,11 @@ Public Class frmMain
                 'Select the media file for using it as source
                 txtSource.Text = openDialog.FileName
 
-                Dim VideoConverterKey As String = ""
+                Dim sLibsPath As String = ""
 
                 ' An instance of its own, disposed at End Using, so the field keeps a running
                 ' conversion.
-                Using openConverter As New VideoConverter("UserName", "RegKey", VideoConverterKey)
+                Using openConverter As New VideoConverter("UserName", "RegKey", sLibsPath)
                     'Set the destination file name the same of the source plus the selected format as extension
                     txtDestination.Text = Path.GetDirectoryName(txtSource.Text) + "\" + Path.GetFileName(txtSource.Text) + "." + cboDestinationFormat.Text
                     'Call the propery MediaProperties to get all the media file properties

@@ -14,8 +14,8 @@ Public Class frmMediaProperties
     ''' is still opening.
     ''' </summary>
     Public Async Sub LoadMediaFile(MediaFile As String)
-        Dim RegistrationKey As String = ""
-        Using MyVideoConverter As New VideoConverter("UserName", "RegKey", RegistrationKey)
+        Dim sLibsPath As String = ""
+        Using MyVideoConverter As New VideoConverter("UserName", "RegKey", sLibsPath)
 
             Dim MyMediaProperties As MediaProperties = Await MyVideoConverter.Open(MediaFile)
             ' A Nothing Format is treated as an unopenable file, and is checked before Streams
