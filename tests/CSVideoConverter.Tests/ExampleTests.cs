@@ -9,7 +9,7 @@ using Xunit;
 
 [assembly: CollectionBehavior(DisableTestParallelization = true)]
 
-/// <summary>The C# example's jobs (003), run through its form as the program joins them.</summary>
+/// <summary>The C# example's jobs (CSVideoConverterExample), run through its form as the program joins them.</summary>
 public class ExampleTests
 {
     static FormDriver Start() => new FormDriver(new frmMain());

@@ -2,7 +2,7 @@ using System.IO;
 using System.Windows.Forms;
 using Xunit;
 
-/// <summary>The older C# example's own jobs (001); the rules it shares are tested through 003.</summary>
+/// <summary>The older C# example's own jobs (CSFFmpegExample); the rules it shares are tested through CSVideoConverterExample.</summary>
 public class FFmpegExampleTests
 {
     static FormDriver Start() => new FormDriver(new CSFFmpegExample.frmMain());

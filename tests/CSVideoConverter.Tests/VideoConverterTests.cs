@@ -2,7 +2,7 @@ using System.Diagnostics;
 using CSVideoConverter;
 using Xunit;
 
-/// <summary>The component's own rules (002) that no example reaches.</summary>
+/// <summary>The component's own rules (CSVideoConverter) that no example reaches.</summary>
 public class VideoConverterTests
 {
     // Makes this test program the entry assembly, beside the plug-in folder.

@@ -2,7 +2,7 @@ Imports CSMediaProperties
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>The VB example's jobs (004), run through its own forms as the program joins them.</summary>
+''' <summary>The VB example's jobs (CSVideoConverterExampleVB), run through its own forms as the program joins them.</summary>
 Public Class ExampleVBTests
 
     Private Shared Function Start() As FormDriver
